@@ -1,0 +1,2 @@
+' The tests share the forms' default instances and their database: one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
