@@ -19,7 +19,7 @@ Public Class Form3
         ElseIf Form1.GetNumeric(txttel.Text) = False Then
             MessageBox.Show("Telefon Numarası Kısmına Sadece Numerik Değer Girebilirsiniz '", "UYARI", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
-            ' The grid row is added before the insert and stays even if the insert fails.
+            ' The grid row is added before the insert and removed again if the insert fails.
             Form1.DataGridView1.Rows.Add()
             Form1.DataGridView1.Rows(Kayitsayisi).Cells(0).Value = txtname.Text
             Form1.DataGridView1.Rows(Kayitsayisi).Cells(1).Value = txttel.Text
@@ -36,7 +36,9 @@ Public Class Form3
                 baglanti.Open()
                 komut.ExecuteNonQuery()
             Catch ex As Exception
-
+                Form1.DataGridView1.Rows.RemoveAt(Kayitsayisi)
+                MessageBox.Show("Meydana Gelen Bir Hatadan Dolayı Kayıt Yapılamadı", "HATA", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             Finally
                 baglanti.Close()
                 baglanti.Dispose()

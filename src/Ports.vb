@@ -76,6 +76,9 @@ Public Class Ports
             Baglanti.Close()
         End Try
 
+        ' With nothing selected the serial port is left as it is.
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
+
         ' SerialPort rejects a PortName change while open, so it is closed first and left closed.
         If Form1.SerialPort1.IsOpen = True Then
             Form1.SerialPort1.Close()

@@ -28,4 +28,15 @@ Public Class Form3Testleri
         Assert.Equal(Satir, Forms.Form1.DataGridView1.Rows.Count)
         Assert.False(IO.File.Exists(Veritabani))
     End Sub
+
+    <Fact>
+    Public Sub KayitYapilamazsaHataGosterilirVeSatirEklenmez()
+        IO.File.Delete(IO.Path.ChangeExtension(Veritabani, ".sql"))
+        Dim Satir = Forms.Form1.DataGridView1.Rows.Count
+        Forms.Form3.txtname.Text = "Ali Veli"
+        Forms.Form3.txttel.Text = "05551234567"
+        Assert.Equal("HATA", Mesaj(Forms.Form3.Button1))
+        Assert.Equal(Satir, Forms.Form1.DataGridView1.Rows.Count)
+        Assert.Equal("Ali Veli", Forms.Form3.txtname.Text)
+    End Sub
 End Class

@@ -15,5 +15,8 @@ Public Class PortsTestleri
         Forms.Ports.Close()
         Forms.Ports.Show()
         Assert.Equal(Port, Forms.Ports.ListBox1.SelectedItem)
+        Forms.Ports.ListBox1.ClearSelected()
+        Assert.Equal("BİLGİ", Mesaj(Forms.Ports.Button1))
+        Assert.Equal(Port, Forms.Form1.SerialPort1.PortName)
     End Sub
 End Class
