@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Public Class Form3
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttel.TextChanged
+    Private Sub txttel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttel.TextChanged
 
     End Sub
 
