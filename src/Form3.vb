@@ -6,9 +6,8 @@ Public Class Form3
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim Kayitsayisi As Integer = 0
         ' Read before Rows.Add so it serves as the index of the row added below.
-        Kayitsayisi = Form1.DataGridView1.Rows.Count
+        Dim Kayitsayisi As Integer = Form1.DataGridView1.Rows.Count
 
         ' Checks run in order and only the first failing one is reported; nothing is added unless
         ' all pass.

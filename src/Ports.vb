@@ -53,13 +53,11 @@ Public Class Ports
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim SorguMetni As String = ""
-
         Dim yol As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Database\GSMUSB.mdb"
         Dim Baglanti As New OleDbConnection(yol)
 
         ' There is no Where clause, so every row of Options gets the new port name.
-        SorguMetni = "Update Options Set PortName=?"
+        Dim SorguMetni As String = "Update Options Set PortName=?"
 
 
         Dim komut As New OleDbCommand(SorguMetni, Baglanti)
